@@ -91,6 +91,15 @@ Public Module modPasswords
         frmMain.ActualizarLista()
     End Sub
 
+    ' Writes the lines in the order importCSV reads them.
+    Sub exportCSV(path As String)
+        Dim lines As New List(Of String)
+        For Each cPass As clsPass In clsPass.colPasswords
+            lines.Add(Join({cPass.GetNombre, cPass.GetPassword, cPass.GetDetail, cPass.GetUser, cPass.GetExtraInfo}, ","))
+        Next
+        System.IO.File.WriteAllLines(path, lines)
+    End Sub
+
     Sub SaveLogAttempt(attemptPass As String)
         If Not System.IO.File.Exists(passdat) Then Exit Sub
         Dim PasswordPlainTxt As String
