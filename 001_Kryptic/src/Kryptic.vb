@@ -5,8 +5,8 @@ Public Class Kryptic
     'Entre0Y15 recibe un numero y lo devuelve entre 0 y 15.
     Private Function Entre0Y15(ByVal num As Long) As Integer
         Do While num < 0 Or num > 15
-            If num > 15 Then num -= 15
-            If num < 0 Then num += 15
+            If num > 15 Then num -= 16
+            If num < 0 Then num += 16
         Loop
         Return num
     End Function
@@ -14,8 +14,8 @@ Public Class Kryptic
     'Recibe un número y lo devuelve entre 0 y 255
     Private Function Entre0Y255(ByVal num As Long) As Integer
         Do While num < 0 Or num > 255
-            If num > 255 Then num -= 255
-            If num < 0 Then num += 255
+            If num > 255 Then num -= 256
+            If num < 0 Then num += 256
         Loop
         Return num
     End Function
@@ -23,8 +23,8 @@ Public Class Kryptic
     'Recibe un número y lo devuelve entre 0 y 65535
     Private Function Entre0Y65535(ByVal num As Long) As Integer
         Do While num < 0 Or num > 65535
-            If num > 65535 Then num -= 65535
-            If num < 0 Then num += 65535
+            If num > 65535 Then num -= 65536
+            If num < 0 Then num += 65536
         Loop
         Return num
     End Function
