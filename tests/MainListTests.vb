@@ -1,0 +1,51 @@
+Public Class MainListTests
+    Inherits DataFolder
+
+    Private Shared Function Listed(search As String) As List(Of String)
+        AgregaPassword(Entry("Bank", "p", "www.bank.example"))
+        AgregaPassword(Entry("Mail work", "p", "mail.example.com"))
+        AgregaPassword(Entry("mail home", "p", ""))
+        AgregaPassword(Entry("Shop", "p", "Bank card"))
+        Dim f As New frmMain
+        f.txtSearch.Text = search
+        f.ActualizarLista()
+        Dim l As New List(Of String)
+        For Each item As Object In f.lst.Items
+            l.Add(item.ToString())
+        Next
+        f.Dispose()
+        Return l
+    End Function
+
+    <Fact>
+    Public Sub EveryEntryIsListedSortedWithoutASearch()
+        Assert.Equal({"Bank - www.bank.example", "mail home", "Mail work - mail.example.com", "Shop - Bank card"}, Listed(""))
+    End Sub
+
+    <Fact>
+    Public Sub TheSearchKeepsEntriesHoldingEveryWordInNameOrDetail()
+        Assert.Equal({"Bank - www.bank.example", "Shop - Bank card"}, Listed("BANK"))
+        Assert.Equal({"Mail work - mail.example.com"}, Listed("work  example"))
+        Assert.Equal({"Shop - Bank card"}, Listed("shop card"))
+        Assert.Empty(Listed("bank mail"))
+    End Sub
+
+    <Fact>
+    Public Sub ARandomPasswordHasEightCharactersOfItsRange()
+        Dim p As String = RandomPassword()
+        Assert.Matches("^[A-|]{8}$", p)
+        Assert.NotEqual(p, RandomPassword())
+    End Sub
+
+    <Fact>
+    Public Sub OnlyADetailThatLooksLikeAnAddressIsAUrl()
+        Assert.True(EsURL("www.bank"))
+        Assert.True(EsURL("https://bank"))
+        Assert.True(EsURL("bank.example"))
+        Assert.False(EsURL("joe@mail.example.com"))
+        Assert.False(EsURL(""))
+        Assert.False(EsURL("bank."))
+        Assert.False(EsURL("x"))
+    End Sub
+
+End Class
