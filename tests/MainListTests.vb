@@ -1,11 +1,14 @@
 Public Class MainListTests
     Inherits DataFolder
 
-    Private Shared Function Listed(search As String) As List(Of String)
+    Public Sub New()
         AgregaPassword(Entry("Bank", "p", "www.bank.example"))
         AgregaPassword(Entry("Mail work", "p", "mail.example.com"))
         AgregaPassword(Entry("mail home", "p", ""))
         AgregaPassword(Entry("Shop", "p", "Bank card"))
+    End Sub
+
+    Private Shared Function Listed(search As String) As List(Of String)
         Dim f As New frmMain
         f.txtSearch.Text = search
         f.ActualizarLista()
