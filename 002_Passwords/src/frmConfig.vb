@@ -130,6 +130,7 @@ Public Class frmConfig
 
     Private Sub cmdChangeLanguage_Click(sender As Object, e As EventArgs) Handles cmdChangeLanguage.Click
         frmLanguage.Ini()
+        Me.Enabled = True
         ' The language dialog may have changed the strings, so this form and the main form are
         ' relabelled.
         Me.SetLanguage()

@@ -108,6 +108,7 @@ Public Class frmSetPass
             MessageBox.Show(clsLanguage.GetValue("PasswordChangedSuccessfullyMessage", "Password changed successfully"))
             frmMain.ActualizarLista()
             frmConfig.Show()
+            frmConfig.Enabled = True
         End If
 
         Me.Hide()

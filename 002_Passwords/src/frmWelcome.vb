@@ -22,6 +22,7 @@ Public Class frmWelcome
             Me.Hide()
             frmLanguage.Ini()
             frmSetPass.IniFirstTime()
+            SetLanguage()
         Else
             Me.Show()
             txtPass.Focus()
