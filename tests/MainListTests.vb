@@ -33,6 +33,31 @@ Public Class MainListTests
         Assert.Empty(Listed("bank mail"))
     End Sub
 
+    Private Shared Sub Run(f As frmMain, name As String, ParamArray args() As Object)
+        GetType(frmMain).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, args)
+    End Sub
+
+    <Fact>
+    Public Sub ADoubleClickCopyCleansTheClipboardOnceAndOnlyWhenSetTo()
+        ConfigDoubleClickBehavior = 0
+        ConfigFirstTimeDoubleClick = 0
+        ConfigCloseAfterGrabbingPassword = 0
+        Dim f As New frmMain
+        f.ActualizarLista()
+        f.lst.SelectedIndex = 0
+
+        ConfigCleanClipboardAfterGrabbingPassword = 0
+        Run(f, "DoubleClicked")
+        Assert.False(f.tim.Enabled)
+
+        ConfigCleanClipboardAfterGrabbingPassword = 1
+        Run(f, "DoubleClicked")
+        Assert.True(f.tim.Enabled)
+        Run(f, "tim_Tick", Nothing, EventArgs.Empty)
+        Assert.False(f.tim.Enabled)
+        f.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ARandomPasswordHasEightCharactersOfItsRange()
         Dim p As String = RandomPassword()

@@ -287,7 +287,7 @@ Public Class frmMain
 
             ' With close and clean both on, the window hides and the timer clears the clipboard
             ' and ends the program after 5000 ms. With close on and clean off, the program ends at
-            ' once and the clipboard keeps the password.
+            ' once and the clipboard keeps the password. With clean off the timer is not started.
             If ConfigCloseAfterGrabbingPassword = 1 Then
                 If ConfigCleanClipboardAfterGrabbingPassword = 1 Then
                     Me.Hide()
@@ -300,7 +300,7 @@ Public Class frmMain
                 End
             End If
 
-            tim.Start()
+            If ConfigCleanClipboardAfterGrabbingPassword = 1 Then tim.Start()
 
         Else
             View()
@@ -309,9 +309,10 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Clears the clipboard, and ends the program if closing after a copy is configured.
+    ''' Clears the clipboard once, and ends the program if closing after a copy is configured.
     ''' </summary>
     Private Sub tim_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tim.Tick
+        tim.Stop()
         SetClipboardText("")
 
         If ConfigCloseAfterGrabbingPassword = 1 Then
