@@ -29,4 +29,16 @@ Public Class ImportTests
         Assert.Equal({"Bank|old|www.bank.example|joe|", "Shop|p3|shop.example|bob|x"}, AllFields())
     End Sub
 
+    <Fact>
+    Public Sub ABlankOrShortLineIsSkippedAndTheOthersAreSaved()
+        Dim csv As String = IO.Path.Combine(Folder, "in.csv")
+        IO.File.WriteAllLines(csv, {"Bank,p1,www.bank.example,joe,", "", "Short,p2", "Shop,p3,shop.example,bob,x"})
+
+        importCSV(csv)
+
+        clsPass.colPasswords = New Collection
+        clsPass.LoadPasswords()
+        Assert.Equal({"Bank|p1|www.bank.example|joe|", "Shop|p3|shop.example|bob|x"}, AllFields())
+    End Sub
+
 End Class

@@ -82,6 +82,8 @@ Public Module modPasswords
         For Each strLine As String In strFile
             Dim cPass As New clsPass()
             Dim strSep() As String = Split(strLine, ",")
+            ' A blank line or one with fewer than five fields is skipped.
+            If UBound(strSep) < 4 Then Continue For
             cPass.SetValues(strSep(0), strSep(1), strSep(2), strSep(3), strSep(4))
             Try
                 clsPass.colPasswords.Add(cPass, cPass.GetKey())
