@@ -15,6 +15,19 @@ Public Class StoreTests
     End Sub
 
     <Fact>
+    Public Sub AStoreWithALinePastTheSecondStillLoads()
+        AgregaPassword(Entry("Bank", "p1", "www.bank.example"))
+        Dim expected As List(Of String) = AllFields()
+        clsPass.SavePasswords()
+        IO.File.AppendAllText(passdat, vbCrLf)
+
+        clsPass.colPasswords = New Collection
+        Assert.True(Task.Run(AddressOf clsPass.LoadPasswords).Wait(10000))
+
+        Assert.Equal(expected, AllFields())
+    End Sub
+
+    <Fact>
     Public Sub AnEmptyListSavesAndLoads()
         clsPass.SavePasswords()
         AgregaPassword(Entry("Stale", "p", ""))

@@ -96,6 +96,9 @@ Public Class clsPass
                 Else
                     UTF8line += sr.ReadLine
                 End If
+            Else
+                ' Later lines are not used, but are read so that the end of the file is reached.
+                sr.ReadLine()
             End If
             nLine += 1
         Loop
