@@ -48,7 +48,7 @@ Public Class frmLanguage
                 Exit Sub
             End If
         Next
-        cmbLanguage.SelectedText = CStr(0)
+        cmbLanguage.SelectedIndex = 0
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

@@ -224,7 +224,7 @@ Public Class frmMain
             End If
 
             ' Show menu
-            mnu.Show(e.X + Me.Location.X, e.Y + Me.Location.Y)
+            mnu.Show(lst, e.X, e.Y)
         End If
 
     End Sub
