@@ -71,7 +71,8 @@ Public Class StoreTests
         ConfigFirstTimeToDo = 7
         ConfigDoubleClickBehavior = 7
         language = "English"
-        clsPass.LoadConfig()
+        IO.File.AppendAllText(passdatConfig, vbCrLf)
+        Assert.True(Task.Run(AddressOf clsPass.LoadConfig).Wait(10000))
 
         Assert.Equal({1, 1, 0, 0, 0, 0}, {ConfigCloseAfterGrabbingPassword, ConfigCleanClipboardAfterGrabbingPassword, ConfigAlwaysOnTop, ConfigFirstTimeDoubleClick, ConfigFirstTimeToDo, ConfigDoubleClickBehavior})
         Assert.Equal("Spanish", language)

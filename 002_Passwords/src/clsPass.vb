@@ -323,6 +323,9 @@ Public Class clsPass
                     ConfigDoubleClickBehavior = CInt(sr.ReadLine)
                 Case 7
                     language = sr.ReadLine
+                Case Else
+                    ' Later lines are not used, but are read so that the end of the file is reached.
+                    sr.ReadLine()
             End Select
             i += 1
         Loop
