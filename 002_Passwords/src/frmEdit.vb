@@ -91,11 +91,11 @@ Public Class frmEdit
             Next
         End If
 
-        modPasswords.errorCheck1(Me.txtNombre.Text)
-        modPasswords.errorCheck1(Me.txtPassword.Text)
-        modPasswords.errorCheck1(Me.txtDetail.Text)
-        modPasswords.errorCheck1(Me.txtUser.Text)
-        modPasswords.errorCheck1(Me.txtExtraInfo.Text)
+        modPasswords.CheckForLineBreak(Me.txtNombre.Text)
+        modPasswords.CheckForLineBreak(Me.txtPassword.Text)
+        modPasswords.CheckForLineBreak(Me.txtDetail.Text)
+        modPasswords.CheckForLineBreak(Me.txtUser.Text)
+        modPasswords.CheckForLineBreak(Me.txtExtraInfo.Text)
 
         cContraseña = New clsPass
         cContraseña.SetValues(Me.txtNombre.Text, Me.txtPassword.Text, Me.txtDetail.Text, Me.txtUser.Text, Me.txtExtraInfo.Text)

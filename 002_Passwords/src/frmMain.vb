@@ -233,7 +233,7 @@ Public Class frmMain
         EliminarItem()
     End Sub
 
-    Private Sub CopyPasswordTopClipboard()
+    Private Sub CopyPasswordToClipboard()
         If IsNothing(lst.SelectedItem) Then Exit Sub
         Dim c As clsPass = CType(lst.SelectedItem, clsPass)
         SetClipboardText(c.GetPassword)
@@ -246,7 +246,7 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuGetPassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGetPassword.Click
-        CopyPasswordTopClipboard()
+        CopyPasswordToClipboard()
     End Sub
 
     Private Sub lst_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lst.MouseDoubleClick
@@ -260,7 +260,7 @@ Public Class frmMain
         ' A value of 0 copies the password; any other value opens the view form.
         If ConfigDoubleClickBehavior = 0 Then
 
-            CopyPasswordTopClipboard()
+            CopyPasswordToClipboard()
 
             ' The explanation is shown once, then the flag is cleared and saved so it does not
             ' appear again.
@@ -329,7 +329,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub chkAlwaysOnTop_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAlwaysOnTop.Click
+    Private Sub chkAlwaysOnTop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAlwaysOnTop.Click
         ' This is wired to Click, not CheckedChanged, so setting Checked from code in Load does
         ' not save the config again.
         ConfigAlwaysOnTop = IIf(chkAlwaysOnTop.Checked, 1, 0)
@@ -407,7 +407,7 @@ Public Class frmMain
         UpDownList(e)
     End Sub
 
-    Private Sub lnkSourceforge_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkCheckForUpdates.LinkClicked
+    Private Sub lnkCheckForUpdates_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkCheckForUpdates.LinkClicked
         System.Diagnostics.Process.Start("http://helpdesk.example/")
 
     End Sub

@@ -12,13 +12,13 @@ Public Class frmWelcome
         Dim lang As clsLanguage = clsLanguage.GetInstance(Passwords.language)
         SetLanguage()
 
-        Dim showMode As Boolean = True
+        Dim firstTime As Boolean = True
 
         If System.IO.File.Exists(Passwords.passdat) Then
-            showMode = False
+            firstTime = False
         End If
 
-        If showMode Then 'First time
+        If firstTime Then
             Me.Hide()
             frmLanguage.Ini()
             frmSetPass.IniFirstTime()
@@ -38,7 +38,7 @@ Public Class frmWelcome
             End
         End If
 
-        errorCheck1(txtPass.Text)
+        CheckForLineBreak(txtPass.Text)
         SetAppPass(txtPass.Text)
         Me.Hide()
         clsPass.LoadPasswords()

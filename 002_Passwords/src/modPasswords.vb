@@ -54,7 +54,7 @@ Public Module modPasswords
         AppPass = newPass
     End Sub
 
-    Sub errorCheck1(chkbreak As String)
+    Sub CheckForLineBreak(chkbreak As String)
         If chkbreak.Contains(LineBreak()) Then
             Try
                 MessageBox.Show("Error!")
@@ -156,7 +156,7 @@ Public Module modPasswords
     End Function
 
     Function RandomPassword() As String
-        Dim realPAss As String = ""
+        Dim realPass As String = ""
         Dim currNum As Int32 = 0
         Dim endNum As Int32 = 0
 
@@ -167,11 +167,11 @@ Public Module modPasswords
             While currNum <= 8
                 rng.GetBytes(buf)
                 endNum = CInt(BitConverter.ToUInt32(buf, 0) Mod 60UI) + 65
-                realPAss = realPAss & Chr(endNum)
+                realPass = realPass & Chr(endNum)
                 currNum = currNum + 1
             End While
         End Using
-        Return realPAss
+        Return realPass
     End Function
 
     Function EsURL(txt As String) As Boolean
