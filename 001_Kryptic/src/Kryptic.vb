@@ -88,7 +88,7 @@ Public Class Kryptic
     'Método para desencriptar texto cifrado en hex a normal, podría
     'accidentalmente imprimir caracteres fuera del rango que se considera imprimible.
     Public Function Decrypt(ByVal Text As String, ByVal Key As String) As String
-        Dim clave As Long, cifrado As String, i As Long, j As Long, letra As Integer, llave As Integer, res As Integer, [let] As String
+        Dim clave As Long, cifrado As String, i As Long, j As Long, letra As Integer, llave As Integer, res As Integer
         clave = FormarClave(Key) 'Encuentra clave de encriptacion
         cifrado = ""
         j = 1
@@ -98,8 +98,7 @@ Public Class Kryptic
             res = Entre0Y255(Convert.ToInt32(Mid(Text, i, 2), 16) - If(Len(Key) > 0, Asc(Mid(Key, j, 1)), 0) - clave)
             j += 1 'Sigue de ciclo siguiente letra de la llave
             If j > Len(Key) Then j = 1 'Se dio la vuelta en la llave, empieza de nuevo 
-            [let] = Chr(res) 'Devuelve el caracter desencriptado
-            cifrado += [let]
+            cifrado += Chr(res) 'Devuelve el caracter desencriptado
         Next i
         Return cifrado
     End Function
@@ -125,7 +124,7 @@ Public Class Kryptic
 
     'Método para desencriptar texto cifrado en hex, devuelve el resultado en hex.
     Public Function DecryptHex(ByVal Text As String, ByVal Key As String) As String
-        Dim clave As Long, cifrado As String, i As Long, j As Long, letra As Integer, llave As Integer, res As Integer, [let] As String
+        Dim clave As Long, cifrado As String, i As Long, j As Long, letra As Integer, llave As Integer, res As Integer
         clave = FormarClave(Key) 'Encuentra clave de encriptacion
         cifrado = ""
         j = 1
@@ -134,8 +133,7 @@ Public Class Kryptic
             res = Entre0Y15(Convert.ToInt32(Mid(Text, i, 1), 16) - If(Len(Key) > 0, Asc(Mid(Key, j, 1)), 0) - clave)
             j += 1 'Sigue de ciclo siguiente letra de la llave
             If j > Len(Key) Then j = 1 'Se dio la vuelta en la llave, empieza de nuevo 
-            [let] = Conversion.Hex(res)
-            cifrado += [let]
+            cifrado += Conversion.Hex(res)
         Next i
         Return cifrado
     End Function
@@ -160,7 +158,7 @@ Public Class Kryptic
 
     'Desencripta texto codificado en HEX en UTF8
     Public Function DecryptUTF8(ByVal Text As String, ByVal Key As String) As String
-        Dim clave As Long, cifrado As String, i As Long, j As Long, letra As Integer, llave As Integer, res As Integer, [let] As String
+        Dim clave As Long, cifrado As String, i As Long, j As Long, letra As Integer, llave As Integer, res As Integer
         clave = FormarClaveUnicode(Key) 'Encuentra clave de encriptacion
         cifrado = ""
         j = 1
@@ -170,8 +168,7 @@ Public Class Kryptic
             res = Entre0Y65535(Convert.ToInt32(Mid(Text, i, 4), 16) - If(Len(Key) > 0, AscW(Mid(Key, j, 1)), 0) - clave)
             j += 1 'Sigue de ciclo siguiente letra de la llave
             If j > Len(Key) Then j = 1 'Se dio la vuelta en la llave, empieza de nuevo 
-            [let] = ChrW(res) 'Devuelve el caracter desencriptado
-            cifrado += [let]
+            cifrado += ChrW(res) 'Devuelve el caracter desencriptado
         Next i
         Return cifrado
     End Function

@@ -138,10 +138,9 @@ Public Class clsPass
         If fileVersion = "1.71" OrElse fileVersion = "1.72" Then
             Try
                 nContPass = colLines.Count / 5
-                Dim nExtra As Integer = colLines.Count / 5
 
                 i2 = 1
-                Do While i2 <= nExtra
+                Do While i2 <= nContPass
                     newPass = New clsPass
                     newPass.SetValues(CStr(colLines(i2)), CStr(colLines(i2 + nContPass)), CStr(colLines(i2 + (nContPass * 2))), CStr(colLines(i2 + (nContPass * 3))), CStr(colLines(i2 + (nContPass * 4))))
                     AgregaPassword(newPass)
@@ -178,12 +177,9 @@ Public Class clsPass
     End Function
 
     Public Shared Function LoadToDo() As String
-        Dim newPass As New clsPass
         If Not IO.File.Exists(passdatToDo) Then Return ""
         Dim Kr As New Kryptic.Kryptic
         Dim sr As IO.StreamReader = New IO.StreamReader(passdatToDo)
-        Dim i As Integer = 0
-        Dim colLines As New Collection
         Dim str As String = ""
         Dim cIniciador As String = ""
         Dim nLine As Integer = 1
@@ -225,7 +221,6 @@ Public Class clsPass
         If IO.File.Exists(passdatToDo) Then My.Computer.FileSystem.DeleteFile(passdatToDo)
         Dim Kr As New Kryptic.Kryptic
         Dim sw As IO.StreamWriter = New IO.StreamWriter(passdatToDo)
-        Dim newPass As New clsPass
         sw.WriteLine("U")
         sw.WriteLine(Kr.EncryptUTF8(GetAppPass(True), GetAppPass(True)))
         sw.WriteLine(Kr.EncryptUTF8(todo, GetAppPass(True)))

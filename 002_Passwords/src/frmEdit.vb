@@ -123,8 +123,6 @@ Public Class frmEdit
     Private Sub cmdCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancelar.Click
         If Not Me.EsNuevo Then
             Dim cContraseña As New clsPass
-
-            cContraseña = New clsPass
             cContraseña.SetValues(Me.nombreOriginal, Me.passOriginal, Me.detailOriginal, Me.userOriginal, Me.extraInfoOriginal)
             modPasswords.AgregaPassword(cContraseña)
             clsPass.SavePasswords()

@@ -56,10 +56,9 @@ Public Class frmLanguage
     End Sub
 
     Private Sub cmdAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAceptar.Click
-        Dim lang As clsLanguage
         If cmbLanguage.SelectedIndex > -1 Then
             language = cmbLanguage.SelectedItem.ToString
-            lang = clsLanguage.GetInstance(language)
+            clsLanguage.GetInstance(language)
         End If
         clsPass.SaveConfig()
         Me.Hide()
@@ -70,9 +69,8 @@ Public Class frmLanguage
     ''' configuration.
     ''' </summary>
     Private Sub cmbLanguage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLanguage.SelectedIndexChanged
-        Dim lang As clsLanguage
         language = cmbLanguage.SelectedItem.ToString
-        lang = clsLanguage.GetInstance(language)
+        clsLanguage.GetInstance(language)
         SetLanguage()
     End Sub
 End Class

@@ -129,7 +129,7 @@ Public Class frmMain
     ''' </summary>
     Public Sub ActualizarLista()
         lst.Items.Clear()
-        Dim c As New clsPass
+        Dim c As clsPass
         Dim search As String
 
         search = txtSearch.Text
@@ -371,7 +371,6 @@ Public Class frmMain
     ''' </summary>
     Private Sub UpDownList(ByVal e As System.Windows.Forms.KeyEventArgs)
         If lst.Items.Count = 0 Then Exit Sub
-        Dim Code As Integer = e.KeyCode
         If e.KeyData = Keys.Down Then
             If lst.SelectedIndex = lst.Items.Count - 1 Then
                 lst.SelectedIndex = 0

@@ -9,7 +9,7 @@ Public Class frmWelcome
 
     Private Sub frmWelcome_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         clsPass.LoadConfig()
-        Dim lang As clsLanguage = clsLanguage.GetInstance(Passwords.language)
+        clsLanguage.GetInstance(Passwords.language)
         SetLanguage()
 
         Dim firstTime As Boolean = True
