@@ -94,7 +94,7 @@ Public Class frmMain
             FirstTime = False
         End If
 
-        Me.Text = "PassKey - 1.72"
+        Me.Text = ProgramName & " - " & VersionNumber
 
     End Sub
 
